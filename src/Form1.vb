@@ -197,9 +197,9 @@ Public Class Form1
     Public Sub DISPLAY_Files()
         If txtDir.Text <> "" Then
             Dim pattern As String = cboPattern.Text
-            ' "*.dat (Dat Files)" becomes "*.dat " with its trailing space kept, and a typed
-            ' pattern without a bracket passes unchanged.
-            If pattern.IndexOf("(") >= 0 Then pattern = pattern.Substring(0, pattern.IndexOf("("))
+            ' "*.dat (Dat Files)" becomes "*.dat", and a typed pattern without a bracket passes
+            ' unchanged.
+            If pattern.IndexOf("(") >= 0 Then pattern = pattern.Substring(0, pattern.IndexOf("(")).TrimEnd()
             lstFiles.Items.Clear()
             Dim dir_info As New System.IO.DirectoryInfo(txtDir.Text)
             ListFiles(lstFiles, pattern, dir_info)
@@ -269,9 +269,9 @@ Public Class Form1
     '****************************************************************************************************************
     Private Sub Timer2_Tick(sender As Object, e As EventArgs) Handles Timer2.Tick
         Seconds = Seconds + 1
-        ' Counts from 1 up to the interval in seconds and then shows 0. A 10-second interval shows
-        ' 1 to 10 and then 0, eleven ticks per cycle.
-        If Seconds > (Time_Interval / 1000) Then Seconds = 0
+        ' Counts from 1 up to the interval in seconds less one and then shows 0. A 10-second
+        ' interval shows 1 to 9 and then 0, ten ticks per cycle.
+        If Seconds >= (Time_Interval / 1000) Then Seconds = 0
         Label_Countdown.Text = Seconds
     End Sub
 
@@ -347,10 +347,10 @@ Public Class Form1
         Button3.Enabled = False
 
         If RadioButton4.Checked = True Then
-            ' Only the label is refreshed; DATA_SystemTime, which the filter uses, keeps the
-            ' startup time.
+            ' The label and DATA_SystemTime, which the filter uses, take the same time.
             Dim dtDate As Date = Date.Now.ToString("yyyy/MM/dd HH:mm:ss")
             txtSysTime.Text = dtDate
+            DATA_SystemTime = dtDate
         End If
     End Sub
 
@@ -368,7 +368,7 @@ Public Class Form1
             ComboBox1.Enabled = False
             Timer1.Stop()
             Timer2.Stop()
-            ' Seconds is not reset, so the countdown resumes from its old value.
+            Seconds = 0
             Label_Countdown.Text = "0"
         End If
 
@@ -502,11 +502,10 @@ Public Class Form1
         LOCAL_MAC_Address = adapters(0).GetPhysicalAddress.ToString
 
 
-        ' This handler reads license.dat beside the executable, while Form1_Load reads it from the
-        ' application-data folder.
-        If File.Exists(Application.StartupPath & "\license.dat") = True Then
+        ' Reads the same license.dat in the application-data folder as Form1_Load.
+        If File.Exists(User_Folder + "\BeldeTec - FileSupervisor\license.dat") = True Then
             'DECRYPT License File and Read License Information
-            Call DecryptFile(Application.StartupPath & "\license.dat", Application.StartupPath & "\license.tmp", sSecretKey)
+            Call DecryptFile(User_Folder + "\BeldeTec - FileSupervisor\license.dat", Application.StartupPath & "\license.tmp", sSecretKey)
             Call SYSTEM_Decrypt()
             Kill(Application.StartupPath & "\license.tmp")
             If LICENSE_Product_ID <> "BeldeTec - FileSupervisor" Then

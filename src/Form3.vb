@@ -5,7 +5,7 @@ Public Class Form3
 
     Private Sub Form3_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
-        If LICENSE_Product_ID = "BeldeTec_FileSupervisor" Then
+        If LICENSE_Product_ID = "BeldeTec - FileSupervisor" Then
             Label1.Text = ("Software activated.")
             Label2.Visible = False
             Label3.Visible = False
@@ -80,6 +80,10 @@ Public Class Form3
 
         Dim sFileName_4 As String = sDay & sMonth & sYear
 
+        If Not System.IO.Directory.Exists(User_Folder & "\BeldeTec - FileSupervisor") Then
+            System.IO.Directory.CreateDirectory(User_Folder & "\BeldeTec - FileSupervisor")
+        End If
+
         FileOpen(1, User_Folder & "\BeldeTec - FileSupervisor\" & sFilename_2, OpenMode.Output)
         PrintLine(1, "I2D:" & REQUEST_Email_Address & ":" & LOCAL_MAC_Address)
         FileClose(1)
@@ -108,7 +112,7 @@ err:
     End Sub
 
     Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
-        If LICENSE_Product_ID <> "BeldeTec_FileSupervisor" And LICENSE_Product_ID <> "BeldeTec_FileSupervisor (Eval)" Then
+        If LICENSE_Product_ID <> "BeldeTec - FileSupervisor" And LICENSE_Product_ID <> "BeldeTec_FileSupervisor (Eval)" Then
             End
         Else
             Me.Close()

@@ -1,0 +1,14 @@
+Public Class Form2
+
+    Private Sub Form2_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+        Label1.Text = ("BeldeTec - FileSupervisor" & Chr(13) & "Version " & BeldeTec_FileSupervisor_Version)
+        Label2.Text = ("Serial Number: " & LICENSE_Serial_Number & Chr(13) & _
+                       "Company: " & LICENSE_Company_Name & Chr(13) & _
+                       "Email: " & LICENSE_Email_Address)
+    End Sub
+
+    Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
+        Me.Close()
+    End Sub
+
+End Class
