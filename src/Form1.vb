@@ -43,6 +43,7 @@ Public Class Form1
             End If
             ' Runs the once-a-second countdown; Timer1 itself only starts when CheckBox4 is
             ' checked.
+            Time_Interval = 10000
             Timer2.Interval = 1000
             Timer2.Start()
         Else
@@ -239,9 +240,11 @@ Public Class Form1
         Me.Cursor = Cursors.WaitCursor
 
         Try
-            ' Removes the cache folder itself along with its contents. A file in use makes Delete
-            ' throw partway, and the error is ignored, so part of the tree may remain.
+            ' Removes the cache folder with its contents and makes it again, empty, for the list
+            ' that shows it. A file in use makes Delete throw partway, and the error is ignored, so
+            ' part of the tree may remain.
             System.IO.Directory.Delete(System.Environment.GetFolderPath(Environment.SpecialFolder.InternetCache), True)
+            System.IO.Directory.CreateDirectory(System.Environment.GetFolderPath(Environment.SpecialFolder.InternetCache))
         Catch ex As Exception
         End Try
 
@@ -255,11 +258,14 @@ Public Class Form1
     '****************************************************************************************************************
     Public Sub ERASE_Cookies()
 
-        ' Only files at the top of the Cookies folder are removed. With no handler here, a locked
-        ' file throws back to the timer or button that called.
+        ' Only files at the top of the Cookies folder are removed. A locked file is left and the
+        ' others are still removed.
         For Each sFile As String In System.IO.Directory.GetFiles(System.Environment.GetFolderPath(Environment.SpecialFolder.Cookies))
             Dim fileToDelete As New System.IO.FileInfo(sFile)
-            fileToDelete.Delete()
+            Try
+                fileToDelete.Delete()
+            Catch ex As IOException
+            End Try
         Next
 
     End Sub
@@ -399,7 +405,7 @@ Public Class Form1
             ' InStr matches the extension anywhere in the text, including folder names, not only
             ' at the end.
             If InStr(lstFiles.Text, ".bmp") Or InStr(lstFiles.Text, ".gif") Or InStr(lstFiles.Text, ".jpg") Or InStr(lstFiles.Text, ".png") Then
-                PictureBox1.Image = Image.FromFile(lstFiles.Text)
+                PictureBox1.Image = Image.FromStream(New MemoryStream(File.ReadAllBytes(lstFiles.Text)))
             Else
                 PictureBox1.Image = Nothing
             End If
@@ -408,7 +414,7 @@ Public Class Form1
 
         If RadioButton2.Checked = True Then
             If InStr(lstFiles.Text, ".bmp") Or InStr(lstFiles.Text, ".gif") Or InStr(lstFiles.Text, ".jpg") Or InStr(lstFiles.Text, ".png") Then
-                PictureBox1.Image = Image.FromFile(txtDir.Text & lstFiles.Text)
+                PictureBox1.Image = Image.FromStream(New MemoryStream(File.ReadAllBytes(txtDir.Text & lstFiles.Text)))
             Else
                 PictureBox1.Image = Nothing
             End If

@@ -18,6 +18,7 @@ Module Module1
         cryptoStream = New CryptoStream(fsOutput, desencrypt, CryptoStreamMode.Write)
         Dim bytearrayinput(fsInput.Length - 1) As Byte
         fsInput.Read(bytearrayinput, 0, bytearrayinput.Length)
+        fsInput.Close()
         cryptoStream.Write(bytearrayinput, 0, bytearrayinput.Length)
         cryptoStream.Close()
     End Sub
