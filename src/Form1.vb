@@ -60,13 +60,13 @@ Public Class Form1
         End If
 
         ' Specify the System System Folder names
-        Dim internetInfoFolder As String = System.Environment.GetFolderPath(Environment.SpecialFolder.Cookies)
-        Dim cookiesFolder As String = System.Environment.GetFolderPath(Environment.SpecialFolder.InternetCache)
+        Dim cookiesFolder As String = System.Environment.GetFolderPath(Environment.SpecialFolder.Cookies)
+        Dim internetCacheFolder As String = System.Environment.GetFolderPath(Environment.SpecialFolder.InternetCache)
         Dim historiqueFolder As String = System.Environment.GetFolderPath(Environment.SpecialFolder.History)
 
         ' Add the names to popular listbox and combobox
-        ListBox1.Items.Add(internetInfoFolder)
         ListBox1.Items.Add(cookiesFolder)
+        ListBox1.Items.Add(internetCacheFolder)
         ComboBox1.Items.Add("1")
         ComboBox1.Items.Add("5")
         ComboBox1.Items.Add("10")
