@@ -43,10 +43,10 @@ Public Class Form3
 
         If REQUEST_Email_Address = "" Then Exit Sub
 
-        Dim sFilename_2 As String
-        sFilename_2 = ("get_client.ipk")
+        Dim sRequestFilename As String
+        sRequestFilename = ("get_client.ipk")
 
-        Dim sFilename_3 As String
+        Dim sDateStamp As String
         Dim sDate As String = Format(Date.Now, "short Date")
         Dim lPos As Long
         Dim sDay As String
@@ -64,7 +64,7 @@ Public Class Form3
         lPos = InStr(sDate, "/")
         sYear = Mid(sDate, lPos + 1, Len(sDate))
 
-        sFilename_3 = sDay & sMonth & sYear
+        sDateStamp = sDay & sMonth & sYear
 
         sDate = TimeOfDay
         lPos = InStr(sDate, ":")
@@ -78,21 +78,21 @@ Public Class Form3
         lPos = InStr(sDate, ":")
         sYear = Mid(sDate, lPos + 1, Len(sDate))
 
-        Dim sFileName_4 As String = sDay & sMonth & sYear
+        Dim sTimeStamp As String = sDay & sMonth & sYear
 
         If Not System.IO.Directory.Exists(User_Folder & "\BeldeTec - FileSupervisor") Then
             System.IO.Directory.CreateDirectory(User_Folder & "\BeldeTec - FileSupervisor")
         End If
 
-        FileOpen(1, User_Folder & "\BeldeTec - FileSupervisor\" & sFilename_2, OpenMode.Output)
+        FileOpen(1, User_Folder & "\BeldeTec - FileSupervisor\" & sRequestFilename, OpenMode.Output)
         PrintLine(1, "I2D:" & REQUEST_Email_Address & ":" & LOCAL_MAC_Address)
         FileClose(1)
 
-        My.Computer.FileSystem.CopyFile(User_Folder & "\BeldeTec - FileSupervisor\" & sFilename_2, User_Folder & "\BeldeTec - FileSupervisor\" & sFilename_3 & "_" & sFileName_4 & "_" & sFilename_2)
+        My.Computer.FileSystem.CopyFile(User_Folder & "\BeldeTec - FileSupervisor\" & sRequestFilename, User_Folder & "\BeldeTec - FileSupervisor\" & sDateStamp & "_" & sTimeStamp & "_" & sRequestFilename)
 
-        My.Computer.Network.UploadFile(User_Folder & "\BeldeTec - FileSupervisor\" & sFilename_3 & "_" & sFileName_4 & "_" & sFilename_2, "ftp://activation-server.example/activation/" & sFilename_3 & "_" & sFileName_4 & "_" & sFilename_2, "FTP_USER_PLACEHOLDER", "FTP_PASSWORD_PLACEHOLDER", True, 500, Microsoft.VisualBasic.FileIO.UICancelOption.DoNothing)
+        My.Computer.Network.UploadFile(User_Folder & "\BeldeTec - FileSupervisor\" & sDateStamp & "_" & sTimeStamp & "_" & sRequestFilename, "ftp://activation-server.example/activation/" & sDateStamp & "_" & sTimeStamp & "_" & sRequestFilename, "FTP_USER_PLACEHOLDER", "FTP_PASSWORD_PLACEHOLDER", True, 500, Microsoft.VisualBasic.FileIO.UICancelOption.DoNothing)
 
-        My.Computer.FileSystem.DeleteFile(User_Folder & "\BeldeTec - FileSupervisor\" & sFilename_3 & "_" & sFileName_4 & "_" & sFilename_2)
+        My.Computer.FileSystem.DeleteFile(User_Folder & "\BeldeTec - FileSupervisor\" & sDateStamp & "_" & sTimeStamp & "_" & sRequestFilename)
 
         End
 
