@@ -152,7 +152,6 @@ Public Class Form1
     Private Sub ListFiles(ByVal lst As ListBox,
                        ByVal pattern As String,
                        ByVal dir_info As System.IO.DirectoryInfo)
-        Dim i As Integer
 
         ' Add the files in this directory.
         Dim files() As System.IO.FileInfo = _
@@ -160,7 +159,7 @@ Public Class Form1
         For Each file_info As System.IO.FileInfo In files
             Dim FullName As String = file_info.FullName
             Dim FileName As String = file_info.Name
-            Dim my_FileName As String
+            Dim RelativeName As String
             Dim CreationTime As Date = file_info.CreationTime
             Dim LastWriteTime As Date = file_info.LastWriteTime
             If RadioButton1.Checked = True Then lstFiles.Items.Add(FullName)
@@ -168,8 +167,8 @@ Public Class Form1
                 ' Removes every case-sensitive occurrence of the folder text, so C:\X with
                 ' C:\X\a\b.gif leaves \a\b.gif. Delete, copy and preview rebuild the path as
                 ' txtDir.Text & item, so the folder text must not change between listing and use.
-                my_FileName = Replace(FullName, txtDir.Text, "", 1, -1, CompareMethod.Binary)
-                lstFiles.Items.Add(my_FileName)
+                RelativeName = Replace(FullName, txtDir.Text, "", 1, -1, CompareMethod.Binary)
+                lstFiles.Items.Add(RelativeName)
             End If
             If RadioButton3.Checked = True Then
                 ' Long names become 26 characters plus "..." (29), so Space(30 - Len) never goes
@@ -436,22 +435,22 @@ Public Class Form1
 
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
         If RadioButton1.Checked = True Then
-            Dim mystr As String = Replace(lstFiles.Text, txtDir.Text, "", 1, -1, CompareMethod.Binary)
+            Dim copyName As String = Replace(lstFiles.Text, txtDir.Text, "", 1, -1, CompareMethod.Binary)
             ' Strips everything up to the last backslash, so \a\b.gif becomes b.gif and copies
             ' from any subfolder land flat in Files.
-            Do While InStr(mystr, "\", CompareMethod.Binary) <> 0
-                mystr = Mid(mystr, InStr(mystr, "\", CompareMethod.Binary) + 1, Len(mystr))
+            Do While InStr(copyName, "\", CompareMethod.Binary) <> 0
+                copyName = Mid(copyName, InStr(copyName, "\", CompareMethod.Binary) + 1, Len(copyName))
             Loop
             ' This File.Copy overload does not overwrite, so copying a name already in Files
             ' raises.
-            File.Copy(lstFiles.Text, Application.StartupPath & "\Files\" & mystr)
+            File.Copy(lstFiles.Text, Application.StartupPath & "\Files\" & copyName)
             Button4.Enabled = False
         End If
         If RadioButton2.Checked = True Then
-            Dim mystr As String = Replace(lstFiles.Text, txtDir.Text, "", 1, -1, CompareMethod.Binary)
+            Dim copyName As String = Replace(lstFiles.Text, txtDir.Text, "", 1, -1, CompareMethod.Binary)
             ' The item keeps its subfolder part, so the copy goes to a matching subfolder under
             ' Files, which must already exist.
-            File.Copy(txtDir.Text & lstFiles.Text, Application.StartupPath & "\Files\" & mystr)
+            File.Copy(txtDir.Text & lstFiles.Text, Application.StartupPath & "\Files\" & copyName)
 
         End If
 
