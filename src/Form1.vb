@@ -72,7 +72,7 @@ Public Class Form1
         ComboBox1.Items.Add("10")
         ComboBox1.Items.Add("30")
         ' 10000 / 1000 gives 10, matching the "10" item.
-        ComboBox1.Text = CType(Time_Interval / 1000, String)
+        ComboBox1.Text = Time_Interval / 1000
 
         ' Disable View function 
         Label2.Enabled = False
@@ -177,10 +177,10 @@ Public Class Form1
                 lstFiles.Items.Add(FileName + Space(30 - Len(FileName)) + vbTab & CreationTime & vbTab & LastWriteTime)
             End If
             If RadioButton4.Checked = True Then
-                ' Keeps files written at or after DATA_SystemTime, which is fixed when the form is
-                ' created. Its string round trip drops fractions of a second, so files written in
-                ' the startup second still qualify.
-                If DateTime.Compare(LastWriteTime, CDate(CStr(DATA_SystemTime))) >= 0 Then
+                ' Keeps files written at or after DATA_SystemTime, which is taken when the form is
+                ' created and again when this view is chosen. It passes through a string, which
+                ' drops fractions of a second, so files written in that second still qualify.
+                If DateTime.Compare(LastWriteTime, DATA_SystemTime) >= 0 Then
                     If Len(FileName) > 26 Then FileName = Mid(FileName, 1, 26) + "..."
                     lstFiles.Items.Add(FileName + Space(30 - Len(FileName)) + vbTab & CreationTime & vbTab & LastWriteTime)
                 End If
@@ -365,7 +365,7 @@ Public Class Form1
             ' Each check resets the interval to 10 seconds, replacing any earlier pick in
             ' ComboBox1.
             Time_Interval = 10000
-            ComboBox1.Text = CType(Time_Interval / 1000, String)
+            ComboBox1.Text = Time_Interval / 1000
             Timer1.Interval = Time_Interval
             Timer1.Start()
             Timer2.Start()
