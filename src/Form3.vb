@@ -26,10 +26,10 @@ Public Class Form3
             Exit Sub
         End If
 
-        Label1.Text = ("Software activation requested." & Chr(13) & _
-                      "Enter your email adress to received your license file." & Chr(13) & _
+        Label1.Text = ("Software activation requested." & vbCr & _
+                      "Enter your email adress to received your license file." & vbCr & _
                       ("Click the [OK] button. Check your mailbox in the next 24 hours."))
-        Label2.Text = ("Or use your mail software and send us" & Chr(13) & _
+        Label2.Text = ("Or use your mail software and send us" & vbCr & _
                        "your MAC Address")
         Label3.Text = ("I have a license file.")
 
@@ -161,7 +161,7 @@ err:
         End If
 
         FileOpen(1, User_Folder & "\BeldeTec - FileSupervisor\LIB7FSmail.dat", OpenMode.Output)
-        PrintLine(1, "Send us by email this MAC Address:" & Chr(13) & Chr(10) & LOCAL_MAC_Address & Chr(13) & Chr(10) & "at:" & Chr(13) & Chr(10) & "contact@vendor.example")
+        PrintLine(1, "Send us by email this MAC Address:" & vbCrLf & LOCAL_MAC_Address & vbCrLf & "at:" & vbCrLf & "contact@vendor.example")
         FileClose(1)
         Process.Start("notepad.exe", User_Folder & "\BeldeTec - FileSupervisor\LIB7FSmail.dat")
 
